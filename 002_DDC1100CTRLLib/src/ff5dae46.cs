@@ -1,0 +1,50 @@
+using System;
+using System.Runtime.InteropServices;
+using System.Collections;
+namespace DDC1100CTRLLib
+{
+   [ClassInterface(ClassInterfaceType.None)]
+   public sealed class _DDDC1100CtrlEvents_SinkHelper
+    : _DDDC1100CtrlEvents
+   {
+      /// <summary>
+      /// This holds the cookie for this sink's connection and is 0 until it is assigned.
+      /// </summary>
+      public int m_dwCookie;
+      internal _DDDC1100CtrlEvents_SinkHelper()
+      {
+         this.m_dwCookie = 0;
+      }
+   }
+   internal sealed partial class _DDDC1100CtrlEvents_EventProvider
+    : _DDDC1100CtrlEvents_Event, IDisposable
+   {
+      private UCOMIConnectionPointContainer m_ConnectionPointContainer;
+      private ArrayList m_aEventSinkHelpers;
+      private UCOMIConnectionPoint m_ConnectionPoint;
+      private void Init()
+      {
+         UCOMIConnectionPoint pConnectionPoint = null;
+         // These 16 bytes form the IID of the event interface. FindConnectionPoint uses it to
+         // locate the matching connection point on the container.
+         Guid iIDEvents = new Guid(new byte[] { 0xe9, 0x20, 0x69, 0x23, 0xb6, 0xcc, 0xff, 70, 0xbd, 0xd6, 0xc2, 0x93, 190, 90, 0xe9, 0x9c });
+         this.m_ConnectionPointContainer.FindConnectionPoint(ref iIDEvents, out pConnectionPoint);
+         this.m_ConnectionPoint = (UCOMIConnectionPoint) pConnectionPoint;
+         // The sink list is created only here, so it stays null until Init runs.
+         this.m_aEventSinkHelpers = new ArrayList();
+      }
+      public _DDDC1100CtrlEvents_EventProvider(object RCWContainer)
+      {
+         // The constructor only keeps the container. The connection point lookup and sink list are
+         // deferred to Init.
+         this.m_ConnectionPointContainer = (UCOMIConnectionPointContainer) RCWContainer;
+      }
+      public void Dispose()
+      {
+         // Dispose runs the finalizer's cleanup now, then suppresses finalization so that cleanup
+         // does not run a second time.
+         this.Finalize();
+         GC.SuppressFinalize(this);
+      }
+   }
+}
