@@ -13,6 +13,20 @@ namespace DDC1100CTRLLib
    public class DDC1100CtrlClass
     : _DDDC1100Ctrl, DDC1100Ctrl, _DDDC1100CtrlEvents_Event
    {
+      [DispId(1)]
+      public virtual extern bool bAllowMessages
+      {
+         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)] get;
+         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)] set;
+      }
+      [DispId(2)]
+      public virtual extern string AppPath
+      {
+         [MethodImpl(MethodImplOptions.InternalCall), DispId(2)]
+         [return: MarshalAs(UnmanagedType.BStr)] get;
+         [MethodImpl(MethodImplOptions.InternalCall), DispId(2)]
+         [param: MarshalAs(UnmanagedType.BStr)] set;
+      }
       /// <summary>
       /// PreserveSig makes the native short come back unchanged instead of being turned into an
       /// exception. Every caller must therefore check the returned status itself, because a failure

@@ -12,6 +12,10 @@ namespace DDC1100CTRLLib
     [global::System.Runtime.InteropServices.InterfaceTypeAttribute((short)2)]
     public interface _DDDC1100Ctrl
     {
+        [global::System.Runtime.InteropServices.DispIdAttribute(1)]
+        bool bAllowMessages { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(2)]
+        string AppPath { [return: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)] get; [param: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)] set; }
         /// <summary>
         /// DispIds are the binding contract. Renumbering or reusing one silently routes the call to
         /// a different method on the control.
@@ -124,6 +128,37 @@ namespace DDC1100CTRLLib
         /// </summary>
         [global::System.Runtime.InteropServices.DispIdAttribute(-552)]
         void AboutBox();
+    }
+
+    /// <summary>
+    /// The coclass interface: it shares the default interface's IID, and new on it creates
+    /// DDC1100CtrlClass.
+    /// </summary>
+    [global::System.Runtime.InteropServices.ComImportAttribute()]
+    [global::System.Runtime.InteropServices.GuidAttribute("2412CC89-0A9E-464D-A851-5A2A57080594")]
+    [global::System.Runtime.InteropServices.CoClassAttribute(typeof(DDC1100CtrlClass))]
+    public interface DDC1100Ctrl : _DDDC1100Ctrl, _DDDC1100CtrlEvents_Event
+    {
+    }
+
+    /// <summary>
+    /// The control's event dispinterface; it declares no events.
+    /// </summary>
+    [global::System.Runtime.InteropServices.ComImportAttribute()]
+    [global::System.Runtime.InteropServices.GuidAttribute("236920E9-CCB6-46FF-BDD6-C293BE5AE99C")]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute((short)4096)]
+    [global::System.Runtime.InteropServices.InterfaceTypeAttribute((short)2)]
+    public interface _DDDC1100CtrlEvents
+    {
+    }
+
+    /// <summary>
+    /// The .NET side of _DDDC1100CtrlEvents, served by _DDDC1100CtrlEvents_EventProvider.
+    /// </summary>
+    [global::System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_DDDC1100CtrlEvents), typeof(_DDDC1100CtrlEvents_EventProvider))]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
+    public interface _DDDC1100CtrlEvents_Event
+    {
     }
 
     #pragma warning restore 1591

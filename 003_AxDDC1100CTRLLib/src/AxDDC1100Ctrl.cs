@@ -551,8 +551,22 @@ namespace AxDDC1100CTRLLib
         }
         
         /// <summary>
-        /// Called by AxHost once the control instance exists; this is the only place ocx is
-        /// assigned.
+        /// Where there is no COM (Unix), the stand-in for the control and its board is attached
+        /// here instead; neither the base, which throws there, nor CreateSink is called.
+        /// </summary>
+        protected override void CreateHandle()
+        {
+            if ((System.Environment.OSVersion.Platform == System.PlatformID.Unix))
+            {
+                this.ocx = new DDC1100CTRLLib.DDC1100Board();
+                return;
+            }
+            base.CreateHandle();
+        }
+        
+        /// <summary>
+        /// Called by AxHost once the control instance exists; on Windows this is where ocx is
+        /// assigned, and CreateHandle assigns the stand-in elsewhere.
         /// </summary>
         protected override void AttachInterfaces()
         {
