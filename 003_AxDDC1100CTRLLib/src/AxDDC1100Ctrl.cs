@@ -565,8 +565,8 @@ namespace AxDDC1100CTRLLib
         }
         
         /// <summary>
-        /// Called by AxHost once the control instance exists; on Windows this is where ocx is
-        /// assigned, and CreateHandle assigns the stand-in elsewhere.
+        /// Called by AxHost once the control instance exists; this is where ocx is assigned, but on
+        /// Unix, where CreateHandle assigns the stand-in instead.
         /// </summary>
         protected override void AttachInterfaces()
         {
