@@ -119,6 +119,9 @@ Friend Class Form1
 
         ' load the frame and display it
         bErr = DDC1100Ctrl1.LoadResetFrame
+        If bErr <> 1 Then
+            MsgBox("Error displaying image")
+        End If
     End Sub
 
     Private Sub CommandChecker_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CommandChecker.Click
@@ -133,6 +136,9 @@ Friend Class Form1
 
         ' load the frame and display it
         bErr = DDC1100Ctrl1.LoadResetFrame
+        If bErr <> 1 Then
+            MsgBox("Error displaying image")
+        End If
     End Sub
 
     ''' <summary>

@@ -3,11 +3,15 @@ namespace DDC1100CTRLLib
 {
    internal sealed partial class _DDDC1100CtrlEvents_EventProvider
    {
+      ~_DDDC1100CtrlEvents_EventProvider()
+      {
+         this.Cleanup();
+      }
       /// <summary>
       /// Lets go of the connection point: every sink is unadvised by its cookie, then the point
       /// itself is released. Nothing is held before Init runs.
       /// </summary>
-      public void Finalize()
+      private void Cleanup()
       {
          if (this.m_ConnectionPoint == null)
          {

@@ -43,7 +43,7 @@ namespace DDC1100CTRLLib
       {
          // Dispose runs the finalizer's cleanup now, then suppresses finalization so that cleanup
          // does not run a second time.
-         this.Finalize();
+         this.Cleanup();
          GC.SuppressFinalize(this);
       }
    }
