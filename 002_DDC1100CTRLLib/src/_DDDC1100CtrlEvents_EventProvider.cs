@@ -1,28 +1,50 @@
+using System;
 using System.Runtime.InteropServices;
+using System.Collections;
 namespace DDC1100CTRLLib
 {
-   internal sealed partial class _DDDC1100CtrlEvents_EventProvider
+   [ClassInterface(ClassInterfaceType.None)]
+   public sealed class _DDDC1100CtrlEvents_SinkHelper
+    : _DDDC1100CtrlEvents
    {
-      ~_DDDC1100CtrlEvents_EventProvider()
-      {
-         this.Cleanup();
-      }
       /// <summary>
-      /// Lets go of the connection point: every sink is unadvised by its cookie, then the point
-      /// itself is released. Nothing is held before Init runs.
+      /// This holds the cookie for this sink's connection and is 0 until it is assigned.
       /// </summary>
-      private void Cleanup()
+      public int m_dwCookie;
+      internal _DDDC1100CtrlEvents_SinkHelper()
       {
-         if (this.m_ConnectionPoint == null)
-         {
-            return;
-         }
-         foreach (_DDDC1100CtrlEvents_SinkHelper sinkHelper in this.m_aEventSinkHelpers)
-         {
-            this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
-         }
-         Marshal.ReleaseComObject(this.m_ConnectionPoint);
-         this.m_ConnectionPoint = null;
+         this.m_dwCookie = 0;
+      }
+   }
+   internal sealed partial class _DDDC1100CtrlEvents_EventProvider
+    : _DDDC1100CtrlEvents_Event, IDisposable
+   {
+      private UCOMIConnectionPointContainer m_ConnectionPointContainer;
+      private ArrayList m_aEventSinkHelpers;
+      private UCOMIConnectionPoint m_ConnectionPoint;
+      private void Init()
+      {
+         UCOMIConnectionPoint pConnectionPoint = null;
+         // These 16 bytes form the IID of the event interface. FindConnectionPoint uses it to
+         // locate the matching connection point on the container.
+         Guid iIDEvents = new Guid(new byte[] { 0xe9, 0x20, 0x69, 0x23, 0xb6, 0xcc, 0xff, 70, 0xbd, 0xd6, 0xc2, 0x93, 190, 90, 0xe9, 0x9c });
+         this.m_ConnectionPointContainer.FindConnectionPoint(ref iIDEvents, out pConnectionPoint);
+         this.m_ConnectionPoint = (UCOMIConnectionPoint) pConnectionPoint;
+         // The sink list is created only here, so it stays null until Init runs.
+         this.m_aEventSinkHelpers = new ArrayList();
+      }
+      public _DDDC1100CtrlEvents_EventProvider(object RCWContainer)
+      {
+         // The constructor only keeps the container. The connection point lookup and sink list are
+         // deferred to Init.
+         this.m_ConnectionPointContainer = (UCOMIConnectionPointContainer) RCWContainer;
+      }
+      public void Dispose()
+      {
+         // Dispose runs the finalizer's cleanup now, then suppresses finalization so that cleanup
+         // does not run a second time.
+         this.Cleanup();
+         GC.SuppressFinalize(this);
       }
    }
 }
