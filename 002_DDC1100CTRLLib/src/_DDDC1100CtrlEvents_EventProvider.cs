@@ -24,12 +24,10 @@ namespace DDC1100CTRLLib
       private UCOMIConnectionPoint m_ConnectionPoint;
       private void Init()
       {
-         UCOMIConnectionPoint pConnectionPoint = null;
-         // These 16 bytes form the IID of the event interface. FindConnectionPoint uses it to
-         // locate the matching connection point on the container.
-         Guid iIDEvents = new Guid(new byte[] { 0xe9, 0x20, 0x69, 0x23, 0xb6, 0xcc, 0xff, 70, 0xbd, 0xd6, 0xc2, 0x93, 190, 90, 0xe9, 0x9c });
-         this.m_ConnectionPointContainer.FindConnectionPoint(ref iIDEvents, out pConnectionPoint);
-         this.m_ConnectionPoint = (UCOMIConnectionPoint) pConnectionPoint;
+         // The IID of the event interface. FindConnectionPoint uses it to locate the matching
+         // connection point on the container.
+         Guid iIDEvents = typeof(_DDDC1100CtrlEvents).GUID;
+         this.m_ConnectionPointContainer.FindConnectionPoint(ref iIDEvents, out this.m_ConnectionPoint);
          // The sink list is created only here, so it stays null until Init runs.
          this.m_aEventSinkHelpers = new ArrayList();
       }
