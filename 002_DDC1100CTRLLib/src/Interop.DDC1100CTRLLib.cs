@@ -8,8 +8,8 @@ namespace DDC1100CTRLLib
     /// </summary>
     [global::System.Runtime.InteropServices.ComImportAttribute()]
     [global::System.Runtime.InteropServices.GuidAttribute("2412CC89-0A9E-464D-A851-5A2A57080594")]
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute((short)4112)]
-    [global::System.Runtime.InteropServices.InterfaceTypeAttribute((short)2)]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+    [global::System.Runtime.InteropServices.InterfaceTypeAttribute(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDDC1100Ctrl
     {
         [global::System.Runtime.InteropServices.DispIdAttribute(1)]
@@ -146,8 +146,8 @@ namespace DDC1100CTRLLib
     /// </summary>
     [global::System.Runtime.InteropServices.ComImportAttribute()]
     [global::System.Runtime.InteropServices.GuidAttribute("236920E9-CCB6-46FF-BDD6-C293BE5AE99C")]
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute((short)4096)]
-    [global::System.Runtime.InteropServices.InterfaceTypeAttribute((short)2)]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+    [global::System.Runtime.InteropServices.InterfaceTypeAttribute(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDDC1100CtrlEvents
     {
     }
@@ -156,7 +156,7 @@ namespace DDC1100CTRLLib
     /// The .NET side of _DDDC1100CtrlEvents, served by _DDDC1100CtrlEvents_EventProvider.
     /// </summary>
     [global::System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_DDDC1100CtrlEvents), typeof(_DDDC1100CtrlEvents_EventProvider))]
-    [global::System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
+    [global::System.Runtime.InteropServices.TypeLibTypeAttribute(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public interface _DDDC1100CtrlEvents_Event
     {
     }
